@@ -3,8 +3,10 @@
 
 <html>
 <head>
+    <script type="text/javascript" src="../Scripts/jquery-1.10.2.min.js"></script>
     <script language="javascript" type="text/javascript">
         var Page = '<%= HttpUtility.JavaScriptStringEncode(Request("Page")) %>';
+        var sList = '';
      
     </script>
     <script type="text/javascript">//<![CDATA[
@@ -34,7 +36,7 @@
         $(document).ready(function () {
 
 		 $('#divprint').click(function () {
-        $("#divFileUpload").attr("src","PatientAllFilePrint.aspx?pt_no=" + '<%=HttpUtility.JavaScriptStringEncode(Request("pt_no"))%>' + "&Ipno=" + '<%=HttpUtility.JavaScriptStringEncode(Request("Ipno"))%>' + "&DoCode=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DoCode"))%>' + "&AdmitDate=" + '<%=HttpUtility.JavaScriptStringEncode(Request("AdmitDate"))%>';
+        $("#divFileUpload").attr("src","PatientAllFilePrint.aspx?pt_no=" + '<%=HttpUtility.JavaScriptStringEncode(Request("pt_no"))%>' + "&Ipno=" + '<%=HttpUtility.JavaScriptStringEncode(Request("Ipno"))%>' + "&DoCode=" + '<%=HttpUtility.JavaScriptStringEncode(Request("DoCode"))%>' + "&AdmitDate=" + '<%=HttpUtility.JavaScriptStringEncode(Request("AdmitDate"))%>');
                     window.parent.parent.frames.parent.$('#CallingPageDiv').dialog('close');
             });
             if ('<%=HttpUtility.JavaScriptStringEncode(Request("ExternalFile"))%>' == 'Y') {
@@ -76,6 +78,7 @@ if ('<%=HttpUtility.JavaScriptStringEncode(Request("permissionforhiding")) %>' =
             <ContentTemplate>
                 <input type="hidden" id="hidFolderName" runat="server" />
                 <div id="DivContent1" runat="server" style="width: 100%; height: 90%;">
+                    <iframe id="divFileUpload" style="width: 100%; height: 100%; border: none;"></iframe>
                 </div>
                 <div id="divAttach" runat="server" visible="false">
                     <table style="margin-left: auto; margin-right: auto;">
@@ -122,12 +125,14 @@ if ('<%=HttpUtility.JavaScriptStringEncode(Request("permissionforhiding")) %>' =
                         padding: 2px; color: black; width: 90px; display: inline;">
                         <div id="content">
                             <div class="innercontent">
+                                Print
                             </div>
                         </div>
                     </div>
                 </div>
             </ContentTemplate>
         </asp:UpdatePanel>
+        <input type="hidden" id="hidphyslno" />
     </div>
     </form>
 </body>

@@ -79,7 +79,7 @@ Namespace ASP
             ctrl.ID = "DivContent1"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 90%;")
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                "))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                    <iframe id=""divFileUpload"" style=""width: 100%; height: 100%; border: none;""></iframe>" & vbCrLf & "                                                "))
             Return ctrl
         End Function
 
@@ -313,7 +313,7 @@ Namespace ASP
             writer.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("DoCode")))
             writer.Write("' + ""&AdmitDate="" + '")
             writer.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("AdmitDate")))
-            writer.Write("';" & vbCrLf & "//                return false;" & vbCrLf & "                    window.parent.parent.frames.parent.$('#CallingPageDiv').dialog('close');" & vbCrLf & "            });" & vbCrLf & "            if ('")
+            writer.Write("');" & vbCrLf & "//                return false;" & vbCrLf & "                    window.parent.parent.frames.parent.$('#CallingPageDiv').dialog('close');" & vbCrLf & "            });" & vbCrLf & "            if ('")
             writer.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("ExternalFile")))
             writer.Write("' == 'Y') {" & vbCrLf & "                $(""#divFileUpload"").attr(""src"", ""PatientFileUpdate.aspx?pt_no=")
             writer.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("pt_no")))
