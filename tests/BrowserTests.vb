@@ -20,32 +20,35 @@ Public Class BrowserTests
         driver.Quit()
     End Sub
 
-    Private Function FrameSource(query As String) As String
+    Private Sub Open(query As String)
         driver.Navigate().GoToUrl(site.BaseUrl & query)
+    End Sub
+
+    Private Function FrameSource() As String
         Return driver.FindElement(By.Id("divFileUpload")).GetDomAttribute("src")
     End Function
 
     <Fact>
     Public Sub OpensThePatientsFilesInTheFrame()
-        Assert.Equal("PatientAllFile.aspx?pt_no=P1", FrameSource("?pt_no=P1"))
-        Assert.Equal("PatientFileUpdate.aspx?pt_no=P1", FrameSource("?pt_no=P1&ExternalFile=Y"))
+        Open("?pt_no=P1")
+        Assert.Equal("PatientAllFile.aspx?pt_no=P1", FrameSource())
+        Open("?pt_no=P1&ExternalFile=Y")
+        Assert.Equal("PatientFileUpdate.aspx?pt_no=P1", FrameSource())
     End Sub
 
     <Fact>
     Public Sub PrintLoadsThePrintPageAndClosesTheDialog()
-        FrameSource("?pt_no=P1&Ipno=I9&DoCode=D3&AdmitDate=2026-12-01")
+        Open("?pt_no=P1&Ipno=I9&DoCode=D3&AdmitDate=2026-12-01")
         driver.ExecuteScript("$.fn.dialog = function (arg) { window.dialogArg = arg; };")
         driver.FindElement(By.Id("divprint")).Click()
-        Assert.Equal("PatientAllFilePrint.aspx?pt_no=P1&Ipno=I9&DoCode=D3&AdmitDate=2026-12-01",
-                     driver.FindElement(By.Id("divFileUpload")).GetDomAttribute("src"))
+        Assert.Equal("PatientAllFilePrint.aspx?pt_no=P1&Ipno=I9&DoCode=D3&AdmitDate=2026-12-01", FrameSource())
         Assert.Equal("close", CStr(driver.ExecuteScript("return window.dialogArg;")))
     End Sub
 
     <Fact>
     Public Sub ReloadLoadsThePageAgainInTheFrame()
-        FrameSource("?pt_no=P1&DoCode=D3&VisitNo=V7&Page=NS")
+        Open("?pt_no=P1&DoCode=D3&VisitNo=V7&Page=NS")
         driver.ExecuteScript("ReloadUploadedCaseSheet();")
-        Assert.Equal("UploadedCaseSheet.aspx?Page=NS&PT_NO=P1&DoCode=D3&physlno=&imgCode=&nRows=0&VisitNo=V7",
-                     driver.FindElement(By.Id("divFileUpload")).GetDomAttribute("src"))
+        Assert.Equal("UploadedCaseSheet.aspx?Page=NS&PT_NO=P1&DoCode=D3&physlno=&imgCode=&nRows=0&VisitNo=V7", FrameSource())
     End Sub
 End Class
