@@ -290,9 +290,8 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControlTree(ByVal container As ns_uploadedcasesheet_aspx)
             Me.InitializeCulture()
-            Dim form As HtmlForm = Me.__BuildControlform1()
             Dim parser As IParserAccessor = container
-            parser.AddParsedSubObject(form)
+            parser.AddParsedSubObject(Me.__BuildControlform1())
             container.SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__Render__control1))
         End Sub
 
